@@ -141,6 +141,45 @@ Public Class frmLicense
         End Get
     End Property
 
+    ''' <summary>
+    ''' Kept private so the form is only built through New(IsSplashScreen), which calls it first.
+    ''' </summary>
+    Private Sub New()
+        ' This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        Me.eWeb = New eWebControl.eWebSDK
+        Me.eWebRD = New eWebControl.eWebResultData
+
+        If VER_DEFINED = GP_Version.GPPRO1000 Then
+            Me._esPubKey = esPubKey_Pro : Me._esActvID = esActvID_Pro : Me._esSKUID = esSKUID_Pro
+        ElseIf VER_DEFINED = GP_Version.GP2500 Then
+            Me._esPubKey = esPubKey_2500 : Me._esActvID = esActvID_2500 : Me._esSKUID = esSKUID_Cls
+        Else
+            Me._esPubKey = esPubKey_Cls : Me._esActvID = esActvID_Cls : Me._esSKUID = esSKUID_Cls
+        End If
+
+        Me.curRegDetails = New RegDetails(Me.eWeb)
+
+        Me._IsTrialControls = New Control() {lbTrialNotice, cmdTry, cmdRegister, lbPurchaseNow}
+        Me._IsNotRegControls = New Control() {lbUserName, lbSerialNumber, tbUserName, tbSerialNum, cmdOK, lbPurchaseNow}
+        Me._IsRegControls = New Control() {lbUserName, tbUserName}
+
+        ' The trial set shows at start; a registered copy shows its user name, read only.
+        Dim shown() As Control = Me._IsTrialControls
+        If Me.isReg Then
+            shown = Me._IsRegControls
+            Me.tbUserName.Text = Me.curRegDetails.UserName
+            Me.tbUserName.ReadOnly = True
+        End If
+        For Each c As Control In Me._IsTrialControls.Concat(Me._IsNotRegControls) : c.Visible = False : Next
+        For Each c As Control In shown : c.Visible = True : Next
+
+        AddHandler Me.Load, AddressOf Me.frmLicense_Load
+        AddHandler Me.FormClosed, AddressOf Me.frmLicense_FormClosed
+        AddHandler Me.MouseDown, AddressOf Me.frmLicense_MouseDown
+    End Sub
+
     Public Sub New(ByVal IsSplashScreen As Boolean)
         ' The parameterless constructor must run first so the controls used below, such as
         ' cmdExit, exist before isReg and Visible are touched.

@@ -6,7 +6,6 @@ Imports System.IO
 Imports System.Runtime.Serialization.Formatters.Binary
 Imports System.Data.OleDb
 Imports Microsoft.Win32
-Imports Interop.eWebControl
 Imports VBOLock
 Imports GenoColor.GenoColor
 Partial Public Class frmPalette
@@ -260,6 +259,7 @@ Partial Public Class frmPalette
         Me.New(False)
         _palette.Dispose()
         _palette = StartPalette
+        _paletteFromFile = True
         pnWhite.Controls.Add(_palette)
         _palette_PaletteControl_LayoutChangeEvent(Nothing, Nothing)
     End Sub
@@ -275,7 +275,6 @@ Partial Public Class frmPalette
         menuCustom.Visible = True
         menuMode_DuoColors.Visible = True
         menuEdit_3.Visible = True
-        Me.TopMost = menuAlwaysOnTop.Checked
 
         ' The custom sliders take the trackbars' place, copying their location, width and anchor
         ' so they resize the same way.
@@ -317,13 +316,17 @@ Partial Public Class frmPalette
         Else
             ' Saved settings are read only when no start colour or file was given. The loaded
             ' layout is kept as the last custom size.
-            modReadWriteINI.ReadINIData(Dir_LocalAppData, Me, _palette)
-            _lastCustomWidth = _palette.cWidth
-            _lastCustomHeight = _palette.cHeight
-            _lastCustomGap = _palette.cGap
-            _lastCustomRows = _palette.Rows
-            _lastCustomCols = _palette.Cols
+            ' A window opened from a file keeps the file's layout and takes only the other settings.
+            modReadWriteINI.ReadINIData(Dir_LocalAppData, Me, If(_paletteFromFile, New GenoColor.PaletteControl_new, _palette))
         End If
+        ' Every start keeps its layout as the last custom size, and the on-top setting applies
+        ' once it has been read.
+        _lastCustomWidth = _palette.cWidth
+        _lastCustomHeight = _palette.cHeight
+        _lastCustomGap = _palette.cGap
+        _lastCustomRows = _palette.Rows
+        _lastCustomCols = _palette.Cols
+        Me.TopMost = menuAlwaysOnTop.Checked
 
         ' If neither theme item is checked after loading, Standard is used.
         If menuTheme_Standard.Checked Then

@@ -121,7 +121,7 @@ Partial Public Class frmPalette
     ''' <summary>
     ''' This is Public and has no initializer, so it is Nothing until some caller assigns it.
     ''' </summary>
-    Public Dir_LocalAppData As String
+    Public Shared Dir_LocalAppData As String
 #End Region
 
     'Form overrides dispose to clean up the component list.
