@@ -205,6 +205,8 @@ Partial Public Class frmPalette
             lbBottLogo.Image = My.Resources.logo
         End If
         Me.BackColor = bgColor
+        sldC.BackColor = bgColor
+        sldL.BackColor = bgColor
         menuMain.BackColor = bgColor
         menuMain.ForeColor = fColor
         pnWhite.BackColor = Color.White
