@@ -7,7 +7,7 @@ Namespace AxVBOLock
         Inherits Control
         Implements System.ComponentModel.ISupportInitialize
 
-        Public Const STATUS_NOTFOUND As Integer = 0
+        Private Const STATUS_NOTFOUND As Integer = 0
 
         Public Property OcxState As AxHost.State
         Public Property Hidden As Boolean

@@ -4,9 +4,9 @@
 Namespace eWebControl
 
     Public Class eWebSDK
-        Public Const EWEB_NOT_SUCCESSFUL As Integer = -536870908
-        Public Const EWEB_INVALID_SN As Integer = -536543232
-        Public Const EWEB_INVALID_ACTVKEY As Integer = -536543231
+        Private Const EWEB_NOT_SUCCESSFUL As Integer = -536870908
+        Private Const EWEB_INVALID_SN As Integer = -536543232
+        Private Const EWEB_INVALID_ACTVKEY As Integer = -536543231
 
         Public Function eWeb_ValidateSerialNumber(ByVal SerialNumber As String, ByVal UserName As String, ByVal ExtraData As String, ByVal PublisherKey As String) As Integer
             Return 0
