@@ -46,6 +46,10 @@ Friend Module UiHelper
     ''' framework sets (AuthenticationMode.Windows), and with no saved settings.
     ''' </summary>
     Friend Sub ResetSettings()
+        ' libgdiplus is not thread-safe: the fonts of the windows that earlier tests left behind are
+        ' finalized here, while this thread waits, not on the finalizer thread during a test.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
         Threading.Thread.CurrentPrincipal = New Security.Principal.WindowsPrincipal(Security.Principal.WindowsIdentity.GetCurrent())
         For Each name As String In {"Conf.ini", "color.txt"}
             If File.Exists(DataDir & "\" & name) Then File.Delete(DataDir & "\" & name)
