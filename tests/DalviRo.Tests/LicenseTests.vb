@@ -1,5 +1,4 @@
 Imports System.Linq
-Imports System.Reflection
 
 ''' <summary>
 ''' The licence screen (jobs 1 to 4). No test here closes an unregistered licence form in this
@@ -10,19 +9,6 @@ Public Class LicenseTests
     Public Sub New()
         UiHelper.ResetSettings()
     End Sub
-
-    ''' <summary>
-    ''' Runs the call, answering the message box it opens with OK, and returns its title.
-    ''' </summary>
-    Private Shared Function MessageOf(ByVal act As Action) As String
-        Dim title As String = Nothing
-        UiHelper.OnModal(Function(x) x.GetType().Name = "MessageBoxForm", Sub(m)
-                                                                            title = m.Text
-                                                                            UiHelper.ClickButton(m, "OK")
-                                                                        End Sub)
-        act()
-        Return title
-    End Function
 
     Private Shared Function OpenLicense() As frmLicense
         Dim f As New frmLicense(True)
@@ -72,11 +58,15 @@ Public Class LicenseTests
         Assert.True(lic.tbUserName.Visible And lic.tbSerialNum.Visible And lic.cmdOK.Visible)
         Assert.False(lic.cmdTry.Visible)
 
-        Assert.Equal("GenoPal Pro - Details Required.", MessageOf(AddressOf lic.cmdOK.PerformClick))
+        Dim message As Func(Of String) = OnMessage("")
+        lic.cmdOK.PerformClick()
+        Assert.StartsWith("GenoPal Pro - Details Required." & vbLf, message())
 
         lic.tbUserName.Text = "Jane Doe"
         lic.tbSerialNum.Text = " SN-4711 "
-        Assert.Equal("GenoPal Pro - Invalid Registration Details", MessageOf(AddressOf lic.cmdOK.PerformClick))
+        message = OnMessage("")
+        lic.cmdOK.PerformClick()
+        Assert.StartsWith("GenoPal Pro - Invalid Registration Details" & vbLf, message())
         Dim key = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("Dorvevio").OpenSubKey("GenoPal Pro").OpenSubKey("1.0")
         Assert.Equal("SN-4711", key.GetValue("SerialNum"))
         Assert.Equal("Jane Doe", key.GetValue("RegisteredTo"))
@@ -87,8 +77,9 @@ Public Class LicenseTests
     <Fact>
     Public Sub PurchaseIsNotSuccessful()
         Dim lic As frmLicense = OpenLicense()
-        Dim onClick As MethodInfo = GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance)
-        Assert.Equal("GenoPal Pro - Purchase Unsuccessful.", MessageOf(Sub() onClick.Invoke(lic.lbPurchaseNow, {EventArgs.Empty})))
+        Dim message As Func(Of String) = OnMessage("")
+        Raise(lic.lbPurchaseNow, "OnClick", EventArgs.Empty)
+        Assert.StartsWith("GenoPal Pro - Purchase Unsuccessful." & vbLf, message())
         Assert.True(lic.Visible And lic.cmdExit.Visible)
         lic.Hide()
     End Sub

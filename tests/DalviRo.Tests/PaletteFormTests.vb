@@ -64,6 +64,15 @@ Friend Module PaletteFormDriver
     End Sub
 
     ''' <summary>
+    ''' Closes every main window and swatch a test left open.
+    ''' </summary>
+    Friend Sub CloseWindows()
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) TypeOf x Is frmPalette OrElse TypeOf x Is frmColorSampler).ToList()
+            CloseWindow(f)
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Answers the next message box whose message contains part with OK; the function returns
     ''' its title and message (Mono's message box draws the message, so it is read from its field).
     ''' </summary>
@@ -95,9 +104,7 @@ Public Class PaletteFormTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) TypeOf x Is frmPalette OrElse TypeOf x Is frmColorSampler).ToList()
-            CloseWindow(f)
-        Next
+        CloseWindows()
     End Sub
 
 #Region "Jobs"

@@ -22,9 +22,7 @@ Public Class PaletteMenuFormTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) TypeOf x Is frmPalette OrElse TypeOf x Is frmColorSampler).ToList()
-            CloseWindow(f)
-        Next
+        CloseWindows()
     End Sub
 
     Private Function Hsb(ByVal c As Color) As Double()

@@ -21,17 +21,9 @@ Public Class PickerTests
         Return o.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(o)
     End Function
 
-    Private Shared Sub Invoke(ByVal ctrl As Control, ByVal method As String, ByVal e As EventArgs)
-        GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctrl, {e})
-    End Sub
-
-    Private Shared Sub Mouse(ByVal ctrl As Control, ByVal method As String, ByVal x As Integer, ByVal y As Integer)
-        Invoke(ctrl, method, New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
-    End Sub
-
     Private Shared Sub ClickCell(ByVal p As PaletteControl_new, ByVal x As Integer, ByVal y As Integer)
-        Mouse(p, "OnMouseDown", x, y)
-        Mouse(p, "OnMouseUp", x, y)
+        Mouse(p, "OnMouseDown", New Point(x, y))
+        Mouse(p, "OnMouseUp", New Point(x, y))
     End Sub
 
     ''' <summary>
@@ -56,10 +48,6 @@ Public Class PickerTests
         Return CInt(100 - 100 * (Math.Log10(100 - v) / Math.Log10(100)))
     End Function
 
-    Private Shared Function Rgb(ByVal c As Color) As Integer
-        Return c.ToArgb() And &HFFFFFF
-    End Function
-
     Private Shared Function Distance(ByVal a As Color, ByVal b As Color) As Integer
         Return Math.Max(Math.Abs(CInt(a.R) - b.R), Math.Max(Math.Abs(CInt(a.G) - b.G), Math.Abs(CInt(a.B) - b.B)))
     End Function
@@ -70,29 +58,29 @@ Public Class PickerTests
     Public Sub Job06_SlidersSetDiversity_SuggestMoreSpreadsByThem()
         Dim f As frmPalette = UiHelper.NewWindow()
         Try
-            Dim p As PaletteControl_new = DirectCast(Member(f, "_palette"), PaletteControl_new)
+            Dim p As PaletteControl_new = Pal(f)
             Dim sldC As ctlSlider = DirectCast(Member(f, "sldC"), ctlSlider)
             Dim sldL As ctlSlider = DirectCast(Member(f, "sldL"), ctlSlider)
 
             ' A press near the right end: diversity by the form's log formula
-            Mouse(sldC, "OnMouseDown", sldC.Width * 9 \ 10, 5)
-            Mouse(sldL, "OnMouseDown", sldL.Width * 7 \ 10, 5)
+            Mouse(sldC, "OnMouseDown", New Point(sldC.Width * 9 \ 10, 5))
+            Mouse(sldL, "OnMouseDown", New Point(sldL.Width * 7 \ 10, 5))
             Assert.InRange(sldC.SliderValue, 80, 95)
             Assert.InRange(sldL.SliderValue, 60, 75)
             Assert.Equal(LogDiversity(sldC.SliderValue), p.dC)
             Assert.Equal(LogDiversity(sldL.SliderValue), p.dL)
 
             ' Both at the left end: Suggest More repeats the start colour
-            Mouse(sldC, "OnMouseDown", 0, 5)
-            Mouse(sldL, "OnMouseDown", 0, 5)
+            Mouse(sldC, "OnMouseDown", New Point(0, 5))
+            Mouse(sldL, "OnMouseDown", New Point(0, 5))
             Assert.Equal(0, p.dC)
             Assert.Equal(0, p.dL)
             f.cmdGenerate.PerformClick()
             Assert.All(p.Cells, Sub(c) Assert.InRange(Distance(c, p.StartColor), 0, 1))
 
             ' Dragged to the right end: full diversity, the colours spread
-            Mouse(sldC, "OnMouseMove", sldC.Width + 20, 5)
-            Mouse(sldL, "OnMouseMove", sldL.Width + 20, 5)
+            Mouse(sldC, "OnMouseMove", New Point(sldC.Width + 20, 5))
+            Mouse(sldL, "OnMouseMove", New Point(sldL.Width + 20, 5))
             Assert.Equal(100, p.dC)
             Assert.Equal(100, p.dL)
             f.cmdGenerate.PerformClick()
@@ -106,14 +94,14 @@ Public Class PickerTests
     Public Sub Job07_PickerOkSetsStartColour_CloseKeepsIt()
         Dim f As frmPalette = UiHelper.NewWindow()
         Try
-            Dim p As PaletteControl_new = DirectCast(Member(f, "_palette"), PaletteControl_new)
+            Dim p As PaletteControl_new = Pal(f)
             Dim before As List(Of Integer) = p.Cells.Skip(1).Select(Function(c) c.ToArgb()).ToList()
 
             OnPicker(Sub(d)
                          d.tbColor.Text = "#336699"
                          d.cmdOK.PerformClick()
                      End Sub)
-            Invoke(f.pbCurrentColor, "OnClick", EventArgs.Empty)
+            Raise(f.pbCurrentColor, "OnClick", EventArgs.Empty)
             Assert.Equal(&H336699, Rgb(p.StartColor))
             Assert.Equal(&H336699, Rgb(p.Cells(0)))
             Assert.Equal(&H336699, Rgb(f.pbCurrentColor.BackColor))
@@ -123,7 +111,7 @@ Public Class PickerTests
                          d.tbColor.Text = "#FF0000"
                          d.cmdClose.PerformClick()
                      End Sub)
-            Invoke(f.pbCurrentColor, "OnClick", EventArgs.Empty)
+            Raise(f.pbCurrentColor, "OnClick", EventArgs.Empty)
             Assert.Equal(&H336699, Rgb(p.StartColor))
             Assert.Equal(&H336699, Rgb(f.pbCurrentColor.BackColor))
         Finally
@@ -135,7 +123,7 @@ Public Class PickerTests
     Public Sub Job14_DuoFirstAndLastCellsSetTheTwoColours()
         Dim f As frmPalette = UiHelper.NewWindow()
         Try
-            Dim p As PaletteControl_new = DirectCast(Member(f, "_palette"), PaletteControl_new)
+            Dim p As PaletteControl_new = Pal(f)
             f.menuMode_DuoColors.PerformClick()
             Dim last As Integer = p.Cells.Count - 1
 
@@ -179,10 +167,10 @@ Public Class PickerTests
         Dim shownAfterBad As String = Nothing
         Dim result As Color = ShowPicker(Color.Black, Sub(d)
                                                           d.tbColor.Text = "teal"
-                                                          Invoke(d.tbColor, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                                          Raise(d.tbColor, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                                                           preview = d.pnPreview.BackColor
                                                           d.tbColor.Text = "#12345G"
-                                                          Invoke(d.tbColor, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                                          Raise(d.tbColor, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                                                           shownAfterBad = d.tbColor.Text
                                                           d.tbColor.Text = "no such colour"
                                                           d.cmdOK.PerformClick()
@@ -197,10 +185,10 @@ Public Class PickerTests
         Dim fromField As Color
         Dim result As Color = ShowPicker(Color.FromArgb(255, 0, 0), Sub(d)
                                                                        ' Top row, a third across: hue 120, saturation 1
-                                                                       Mouse(d.pnField, "OnMouseDown", d.pnField.Width \ 3, 0)
+                                                                       Mouse(d.pnField, "OnMouseDown", New Point(d.pnField.Width \ 3, 0))
                                                                        fromField = d.pnPreview.BackColor
                                                                        ' Half brightness
-                                                                       Mouse(d.sldB, "OnMouseDown", d.sldB.Width \ 2, 5)
+                                                                       Mouse(d.sldB, "OnMouseDown", New Point(d.sldB.Width \ 2, 5))
                                                                        d.cmdOK.PerformClick()
                                                                    End Sub)
         Assert.Equal(255, CInt(fromField.G))
@@ -221,7 +209,7 @@ Public Class PickerTests
         File.WriteAllText(PickerDir & "\color.txt", "#123456")
         Dim taken As Color = ShowPicker(Color.Black, Sub(d)
                                                          shownWithFile = d.pnRemembered.Visible
-                                                         Invoke(d.pnRemembered, "OnClick", EventArgs.Empty)
+                                                         Raise(d.pnRemembered, "OnClick", EventArgs.Empty)
                                                          d.cmdOK.PerformClick()
                                                      End Sub)
         Assert.False(shownWithoutFile)
