@@ -202,8 +202,11 @@ Public Class frmColorSampler
                     ' error goes to the Catch below.
                     _gc.HEXtoRGB(Clipboard.GetText(), r, g, b)
                     _cc = Color.FromArgb(r, g, b)
+                    _gc.RGBtoHSB(_cc, _hh, _ss, _bb)
+                    FlipColors()
                     WriteColorValue()
-                    pnPalette.BackColor = _cc
+                    pbFrame.BackColor = _cc
+                    tbStatus.BackColor = _cc
                 End If
             End If
 

@@ -262,6 +262,7 @@ Partial Public Class frmPalette
         _palette.Dispose()
         _palette = StartPalette
         _paletteFromFile = True
+        pbCurrentColor.BackColor = _palette.StartColor
         pnWhite.Controls.Add(_palette)
         _palette_PaletteControl_LayoutChangeEvent(Nothing, Nothing)
     End Sub

@@ -442,7 +442,7 @@ Partial Class frmPalette
         Me.pnFrame_b.Controls.Add(Me.pnFrame_b_l)
         Me.pnFrame_b.Controls.Add(Me.pnFrame_b_r)
         Me.pnFrame_b.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.pnFrame_b.Location = New System.Drawing.Point(0, 291)
+        Me.pnFrame_b.Location = New System.Drawing.Point(0, 309)
         Me.pnFrame_b.Name = "pnFrame_b"
         Me.pnFrame_b.Size = New System.Drawing.Size(340, 9)
         Me.pnFrame_b.TabIndex = 2
@@ -470,7 +470,7 @@ Partial Class frmPalette
         Me.pnFrame_l.Dock = System.Windows.Forms.DockStyle.Left
         Me.pnFrame_l.Location = New System.Drawing.Point(0, 33)
         Me.pnFrame_l.Name = "pnFrame_l"
-        Me.pnFrame_l.Size = New System.Drawing.Size(9, 258)
+        Me.pnFrame_l.Size = New System.Drawing.Size(9, 276)
         Me.pnFrame_l.TabIndex = 3
         '
         'pnFrame_r
@@ -478,7 +478,7 @@ Partial Class frmPalette
         Me.pnFrame_r.Dock = System.Windows.Forms.DockStyle.Right
         Me.pnFrame_r.Location = New System.Drawing.Point(331, 33)
         Me.pnFrame_r.Name = "pnFrame_r"
-        Me.pnFrame_r.Size = New System.Drawing.Size(9, 258)
+        Me.pnFrame_r.Size = New System.Drawing.Size(9, 276)
         Me.pnFrame_r.TabIndex = 4
         '
         'pnWhite
@@ -526,7 +526,7 @@ Partial Class frmPalette
         Me.pnBottControl.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.pnBottControl.Location = New System.Drawing.Point(9, 199)
         Me.pnBottControl.Name = "pnBottControl"
-        Me.pnBottControl.Size = New System.Drawing.Size(322, 92)
+        Me.pnBottControl.Size = New System.Drawing.Size(322, 110)
         Me.pnBottControl.TabIndex = 8
         '
         'lbC
@@ -644,10 +644,11 @@ Partial Class frmPalette
         Me.tbStatus.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.tbStatus.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.tbStatus.Location = New System.Drawing.Point(158, 68)
+        Me.tbStatus.Location = New System.Drawing.Point(6, 91)
+        Me.tbStatus.Multiline = True
         Me.tbStatus.Name = "tbStatus"
         Me.tbStatus.ReadOnly = True
-        Me.tbStatus.Size = New System.Drawing.Size(110, 14)
+        Me.tbStatus.Size = New System.Drawing.Size(310, 16)
         Me.tbStatus.TabIndex = 9
         Me.tbStatus.TabStop = False
         '
@@ -673,7 +674,7 @@ Partial Class frmPalette
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(238, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(238, Byte), Integer))
-        Me.ClientSize = New System.Drawing.Size(340, 300)
+        Me.ClientSize = New System.Drawing.Size(340, 318)
         Me.Controls.Add(Me.pnWhite)
         Me.Controls.Add(Me.pnWhite_l)
         Me.Controls.Add(Me.pnWhite_r)

@@ -47,6 +47,21 @@ Friend Module PaletteFormDriver
         Return p.Cells.Select(Function(c) Rgb(c)).ToArray()
     End Function
 
+    ''' <summary>
+    ''' True when the box shows all its text: no word broken over two lines and the last character
+    ''' inside the box.
+    ''' </summary>
+    Friend Function ShowsWhole(ByVal tb As TextBox) As Boolean
+        Dim start As Integer = 0
+        For Each word As String In tb.Text.Split(" "c)
+            If tb.GetLineFromCharIndex(start) <> tb.GetLineFromCharIndex(start + word.Length - 1) Then Return False
+            start += word.Length + 1
+        Next
+        Dim last As Point = tb.GetPositionFromCharIndex(tb.TextLength - 1)
+        Dim size As Size = TextRenderer.MeasureText(tb.Text.Substring(tb.TextLength - 1), tb.Font, Size.Empty, TextFormatFlags.NoPadding)
+        Return tb.GetPositionFromCharIndex(0).X >= 0 AndAlso last.X + size.Width <= tb.ClientSize.Width AndAlso last.Y + size.Height <= tb.ClientSize.Height
+    End Function
+
     Friend Function Palettes() As List(Of frmPalette)
         Return Application.OpenForms.OfType(Of frmPalette)().ToList()
     End Function
@@ -151,6 +166,9 @@ Public Class PaletteFormTests
         _p.StartColor = Color.FromArgb(255, 128, 0)
         Mouse(_p, "OnMouseDown", CellPoint(_p, 0))
         Assert.Equal("RGB: 255, 128, 0", _f.tbStatus.Text)
+        ' at the minimum width the value shows whole
+        Assert.Equal(340, _f.Width)
+        Assert.True(ShowsWhole(_f.tbStatus))
 
         _f.menuShowHEX.PerformClick()
         Assert.Equal("HEX: FF8000", _f.tbStatus.Text)
@@ -162,6 +180,7 @@ Public Class PaletteFormTests
         Dim c, m, y, k As Integer
         Call New GenoColor.GenoColor().RGBtoCMYK(255, 128, 0, c, m, y, k)
         Assert.Equal("CMYK: " & c & ", " & m & ", " & y & ", " & k, _f.tbStatus.Text)
+        Assert.True(ShowsWhole(_f.tbStatus))
         Assert.Equal(1, {_f.menuShowRGB, _f.menuShowHEX, _f.menuShowHSB, _f.menuShowCMYK}.Count(Function(x) x.Checked))
 
         ' A new selection comes in the checked format
@@ -200,6 +219,22 @@ Public Class PaletteFormTests
         _f.menuShowRGB.PerformClick()
         Assert.Equal(frmPalette.ColorValueType.RGB, s.ShowValue)
         Assert.Equal("RGB: " & c2.R & ", " & c2.G & ", " & c2.B, s.tbStatus.Text)
+
+        ' Ctrl+V of a hex value: the swatch shows it and the nudges go on from it
+        s.Activate()
+        s.tbStatus.Focus()
+        Clipboard.SetText("#00FF00")
+        Process.Start(New ProcessStartInfo("xdotool", "key --window " & s.Handle.ToInt64() & " ctrl+v") With {.UseShellExecute = False}).WaitForExit()
+        For i As Integer = 1 To 40
+            Application.DoEvents()
+            Threading.Thread.Sleep(25)
+        Next
+        Assert.Equal("RGB: 0, 255, 0", s.tbStatus.Text)
+        Assert.Equal(&HFF00, Rgb(s.pbFrame.BackColor))
+        Mouse(s.cmdPlusH, "OnMouseDown", Point.Empty)
+        Dim r, g, b As Byte
+        Call New GenoColor.GenoColor().HSBtoRGB(121, 1, 1, r, g, b)
+        Assert.Equal(Color.FromArgb(r, g, b), s.pbFrame.BackColor)
 
         s.cmdClose.PerformClick()
         Application.DoEvents()

@@ -141,6 +141,7 @@ Public Class PaletteMenuFormTests
     <Fact>
     Public Sub Job18_SaveAsThenOpenGivesSameCells_NewGivesAWindow_BadFileSaysSo()
         Dim file As String = Path.Combine(TestDir, "slim.txt")
+        _p.StartColor = Color.Red
         _f.menuSlim.PerformClick()
         _f.SavePalette(file)
         Assert.Equal("Palette saved.", _f.tbStatus.Text)
@@ -158,7 +159,7 @@ Public Class PaletteMenuFormTests
         Dim opened As frmPalette = NewestWindow(before)
         Assert.True(opened.Visible)
         Assert.Equal(saved, Rgbs(Pal(opened)))
-        Assert.Equal(Rgb(Pal(opened).Cells(0)), Rgb(opened.pbCurrentColor.BackColor))
+        Assert.Equal(&HFF0000, Rgb(opened.pbCurrentColor.BackColor))
         opened.menuLayout.PerformClick()
         Assert.True(opened.menuSlim.Checked)
 
@@ -254,6 +255,7 @@ Public Class PaletteMenuFormTests
 
         _f.menuGettingStarted.PerformClick()
         Assert.Equal("gPpro1.0_User_Manual.pdf file not found.", _f.tbStatus.Text)
+        Assert.True(ShowsWhole(_f.tbStatus))
     End Sub
 #End Region
 
