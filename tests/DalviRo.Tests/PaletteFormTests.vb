@@ -58,8 +58,8 @@ Friend Module PaletteFormDriver
             start += word.Length + 1
         Next
         Dim last As Point = tb.GetPositionFromCharIndex(tb.TextLength - 1)
-        Dim size As Size = TextRenderer.MeasureText(tb.Text.Substring(tb.TextLength - 1), tb.Font, Size.Empty, TextFormatFlags.NoPadding)
-        Return tb.GetPositionFromCharIndex(0).X >= 0 AndAlso last.X + size.Width <= tb.ClientSize.Width AndAlso last.Y + size.Height <= tb.ClientSize.Height
+        Dim lastSize As Size = TextRenderer.MeasureText(tb.Text.Substring(tb.TextLength - 1), tb.Font, Size.Empty, TextFormatFlags.NoPadding)
+        Return tb.GetPositionFromCharIndex(0).X >= 0 AndAlso last.X + lastSize.Width <= tb.ClientSize.Width AndAlso last.Y + lastSize.Height <= tb.ClientSize.Height
     End Function
 
     Friend Function Palettes() As List(Of frmPalette)
