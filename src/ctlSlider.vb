@@ -134,16 +134,20 @@ Public Class ctlSlider
         ' Track
         Dim rectTrack As New Rectangle(hs \ 2, cy - TRACKHEIGHT \ 2, TrackLength, TRACKHEIGHT)
         If _imgTrack IsNot Nothing Then g.DrawImage(_imgTrack, rectTrack)
-        g.DrawLine(New Pen(_lineColor, 2), rectTrack.Left, cy, rectTrack.Right, cy)
+        Using pen As New Pen(_lineColor, 2)
+            g.DrawLine(pen, rectTrack.Left, cy, rectTrack.Right, cy)
+        End Using
 
         ' Handle: a circle for Black, a rounded-off square for Standard
         Dim rectHandle As New Rectangle(hx, cy - hs \ 2, hs, hs)
         If _imgHandle IsNot Nothing Then g.DrawImage(_imgHandle, rectHandle)
-        If _cSkin = frmPalette.Skin.Black Then
-            g.FillEllipse(New SolidBrush(_handleColor), rectHandle)
-        Else
-            g.FillRectangle(New SolidBrush(_handleColor), New Rectangle(hx + 2, cy - hs \ 2, hs - 4, hs))
-        End If
+        Using br As New SolidBrush(_handleColor)
+            If _cSkin = frmPalette.Skin.Black Then
+                g.FillEllipse(br, rectHandle)
+            Else
+                g.FillRectangle(br, New Rectangle(hx + 2, cy - hs \ 2, hs - 4, hs))
+            End If
+        End Using
     End Sub
 #End Region
 

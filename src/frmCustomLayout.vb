@@ -91,6 +91,7 @@ Public Class frmCustomLayout
         ' Drawing through CreateGraphics is not kept by the panel, so the Paint handler calls this
         ' again on every repaint.
         Dim g As Graphics = pnPalettePreview.CreateGraphics
+        Dim brushLarge As New SolidBrush(rectColor), brushNormal As New SolidBrush(rectColor_light)
         g.Clear(Color.White)
         Dim rectDraw As Rectangle
 
@@ -100,16 +101,19 @@ Public Class frmCustomLayout
                 If r = 0 And c = 0 Then
                     ' Large rect
                     rectDraw = New Rectangle(0, 0, numUDWidth.Value, numUDHeight.Value)
-                    g.FillRectangle(New SolidBrush(rectColor), rectDraw)
+                    g.FillRectangle(brushLarge, rectDraw)
                 Else
                     ' Normal
                     rectDraw = New Rectangle(c * (numUDWidth.Value + numUDGap.Value) _
                         , r * (numUDHeight.Value + numUDGap.Value) _
                         , numUDWidth.Value, numUDHeight.Value)
-                    g.FillRectangle(New SolidBrush(rectColor_light), rectDraw)
+                    g.FillRectangle(brushNormal, rectDraw)
                 End If
             Next
         Next
+        brushLarge.Dispose()
+        brushNormal.Dispose()
+        g.Dispose()
     End Sub
 
     Private Sub pnPalettePreview_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnPalettePreview.MouseMove

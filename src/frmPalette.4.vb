@@ -434,11 +434,10 @@ Partial Public Class frmPalette
         Me.Capture = False
         Me.Cursor = Cursors.Default
 
-        Dim bmp As New Bitmap(1, 1)
-        Using g As Graphics = Graphics.FromImage(bmp)
+        Using bmp As New Bitmap(1, 1), g As Graphics = Graphics.FromImage(bmp)
             g.CopyFromScreen(Cursor.Position, Point.Empty, New Size(1, 1))
+            _palette.StartColor = bmp.GetPixel(0, 0)
         End Using
-        _palette.StartColor = bmp.GetPixel(0, 0)
         pbCurrentColor.BackColor = _palette.StartColor
         SetUndoRedoButtons()
     End Sub
@@ -621,6 +620,7 @@ Public Class thisRenderer
         Dim brush As New System.Drawing.Drawing2D.LinearGradientBrush(e.AffectedBounds, Color.Yellow, e.BackColor, _
                 System.Drawing.Drawing2D.LinearGradientMode.Vertical)
         e.Graphics.FillRectangle(brush, e.AffectedBounds)
+        brush.Dispose()
     End Sub
 
     Protected Overrides Sub OnRenderDropDownButtonBackground(e As ToolStripItemRenderEventArgs)
@@ -631,6 +631,7 @@ Public Class thisRenderer
         Dim brush As New System.Drawing.Drawing2D.LinearGradientBrush(e.Item.Bounds, Color.Tomato, e.Item.BackColor, _
                     System.Drawing.Drawing2D.LinearGradientMode.Vertical)
         e.Graphics.FillRectangle(brush, e.Item.Bounds)
+        brush.Dispose()
     End Sub
 
 End Class

@@ -36,16 +36,20 @@ Module modGUI
         ' Drawing through CreateGraphics is not kept; the control's next repaint erases it unless
         ' this is called again.
         Dim g As Graphics = ctrl.CreateGraphics()
+        Dim penDark As New Pen(Color.FromArgb(208, 208, 208), 1), penLight As New Pen(Color.FromArgb(240, 240, 240), 1)
 
         'Paint border
         g.Clear(Color.White)
         ' Three nested outlines, each 1 pixel further in. For a width of 100 they span columns
         ' 0-99, 1-98 and 2-97 from newX, with darker grey outside and lighter grey inside.
-        g.DrawRectangle(New Pen(Color.FromArgb(208, 208, 208), 1), New Rectangle(newX, 0, newWidth - 1, newHeight - 1))
+        g.DrawRectangle(penDark, New Rectangle(newX, newY, newWidth - 1, newHeight - 1))
 
-        g.DrawRectangle(New Pen(Color.FromArgb(240, 240, 240), 1), New Rectangle(newX + 1, 1, newWidth - 3, newHeight - 3))
+        g.DrawRectangle(penLight, New Rectangle(newX + 1, newY + 1, newWidth - 3, newHeight - 3))
 
-        g.DrawRectangle(New Pen(Color.FromArgb(240, 240, 240), 1), New Rectangle(newX + 2, 2, newWidth - 5, newHeight - 5))
+        g.DrawRectangle(penLight, New Rectangle(newX + 2, newY + 2, newWidth - 5, newHeight - 5))
+        penDark.Dispose()
+        penLight.Dispose()
+        g.Dispose()
     End Sub
 
 End Module

@@ -17,8 +17,11 @@ Module modReadWriteINI
             Dim aFileNumber As Integer = FreeFile()
 
             FileOpen(aFileNumber, fileFullName, OpenMode.Binary)
-            WriteINIData(DirectCast(frm, frmPalette), palette, aFileNumber)
-            FileClose(aFileNumber)
+            Try
+                WriteINIData(DirectCast(frm, frmPalette), palette, aFileNumber)
+            Finally
+                FileClose(aFileNumber)
+            End Try
 
         Catch ex As Exception
             'quietly ignore
@@ -128,57 +131,58 @@ Module modReadWriteINI
         INIFullPath = Dir(fileFullName, FileAttribute.Normal)
         If INIFullPath = confFilename Then
             FileOpen(FileNum, fileFullName, OpenMode.Binary)
+            Try
+                While Not EOF(FileNum)
+                    FileGet(FileNum, iniRecord)
+                    Console.WriteLine(iniRecord.Name & ": " & iniRecord.valueInt)
 
-            While Not EOF(FileNum)
-                FileGet(FileNum, iniRecord)
-                Console.WriteLine(iniRecord.Name & ": " & iniRecord.valueInt)
-
-                ' Records are matched by name, so their order in the file does not matter and
-                ' unknown names are skipped.
-                Select Case iniRecord.Name
-                    Case "CustomRows"
-                        iRows = iniRecord.valueInt
-                    Case "CustomCols"
-                        iCols = iniRecord.valueInt
-                    Case "CustomGap"
-                        iGap = iniRecord.valueInt
-                    Case "CellWidth"
-                        iWidth = iniRecord.valueInt
-                    Case "CellHeight"
-                        iHeight = iniRecord.valueInt
+                    ' Records are matched by name, so their order in the file does not matter and
+                    ' unknown names are skipped.
+                    Select Case iniRecord.Name
+                        Case "CustomRows"
+                            iRows = iniRecord.valueInt
+                        Case "CustomCols"
+                            iCols = iniRecord.valueInt
+                        Case "CustomGap"
+                            iGap = iniRecord.valueInt
+                        Case "CellWidth"
+                            iWidth = iniRecord.valueInt
+                        Case "CellHeight"
+                            iHeight = iniRecord.valueInt
 
 
-                    Case "DisplayRGB"
-                        frm.menuShowRGB.Checked = CBool(iniRecord.valueInt)
-                    Case "DisplayHEX"
-                        frm.menuShowHEX.Checked = CBool(iniRecord.valueInt)
-                    Case "DisplayHSB"
-                        frm.menuShowHSB.Checked = CBool(iniRecord.valueInt)
-                    Case "DisplayCMYK"
-                        frm.menuShowCMYK.Checked = CBool(iniRecord.valueInt)
+                        Case "DisplayRGB"
+                            frm.menuShowRGB.Checked = CBool(iniRecord.valueInt)
+                        Case "DisplayHEX"
+                            frm.menuShowHEX.Checked = CBool(iniRecord.valueInt)
+                        Case "DisplayHSB"
+                            frm.menuShowHSB.Checked = CBool(iniRecord.valueInt)
+                        Case "DisplayCMYK"
+                            frm.menuShowCMYK.Checked = CBool(iniRecord.valueInt)
 
-                    Case "Layout"
-                        iPaletteStyle = CType(iniRecord.valueInt, GenoColor.PaletteControl_new.pStyle)
+                        Case "Layout"
+                            iPaletteStyle = CType(iniRecord.valueInt, GenoColor.PaletteControl_new.pStyle)
 
-                    Case "AlwaysOnTop"
-                        frm.menuAlwaysOnTop.Checked = CBool(iniRecord.valueInt)
-                    Case "AutoHide"
-                        frm.menuAutoHide.Checked = CBool(iniRecord.valueInt)
+                        Case "AlwaysOnTop"
+                            frm.menuAlwaysOnTop.Checked = CBool(iniRecord.valueInt)
+                        Case "AutoHide"
+                            frm.menuAutoHide.Checked = CBool(iniRecord.valueInt)
 
-                    Case "ThemeStandard"
-                        frm.menuTheme_Standard.Checked = CBool(iniRecord.valueInt)
-                    Case "ThemeBlack"
-                        frm.menuTheme_Black.Checked = CBool(iniRecord.valueInt)
-                End Select
+                        Case "ThemeStandard"
+                            frm.menuTheme_Standard.Checked = CBool(iniRecord.valueInt)
+                        Case "ThemeBlack"
+                            frm.menuTheme_Black.Checked = CBool(iniRecord.valueInt)
+                    End Select
 
-            End While
+                End While
 
-            ' The layout is applied in one call after every record is read. Any layout key missing
-            ' from the file leaves its value at 0.
-            palette.SetPaletteStyle(iPaletteStyle, iRows, iCols, iWidth, iHeight, iGap)
-
-            'release file access
-            FileClose(FileNum)
+                ' The layout is applied in one call after every record is read. Any layout key missing
+                ' from the file leaves its value at 0.
+                palette.SetPaletteStyle(iPaletteStyle, iRows, iCols, iWidth, iHeight, iGap)
+            Finally
+                'release file access
+                FileClose(FileNum)
+            End Try
         Else
             'file does not exist
         End If
