@@ -138,7 +138,7 @@ Public Class ctlSlider
             g.DrawLine(pen, rectTrack.Left, cy, rectTrack.Right, cy)
         End Using
 
-        ' Handle: a circle for Black, a rounded-off square for Standard
+        ' Handle: a circle for Black, an upright bar for Standard
         Dim rectHandle As New Rectangle(hx, cy - hs \ 2, hs, hs)
         If _imgHandle IsNot Nothing Then g.DrawImage(_imgHandle, rectHandle)
         Using br As New SolidBrush(_handleColor)

@@ -281,7 +281,7 @@ Public Class frmColorSampler
         CType(sender, Button).BackgroundImage = _imgPlus
     End Sub
 
-    Private Sub cmdMinusH_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles cmdMinusH.MouseEnter, cmdMinusS.MouseEnter, cmdMinusB.MouseEnter
+    Private Sub cmdMinus_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles cmdMinusH.MouseEnter, cmdMinusS.MouseEnter, cmdMinusB.MouseEnter
 
         If CType(sender, Button).Tag = "H" Then
             lbH.ForeColor = _fColor
@@ -294,7 +294,7 @@ Public Class frmColorSampler
 
     End Sub
 
-    Private Sub cmdMinusH_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles cmdMinusH.MouseLeave, cmdMinusS.MouseLeave, cmdMinusB.MouseLeave
+    Private Sub cmdMinus_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles cmdMinusH.MouseLeave, cmdMinusS.MouseLeave, cmdMinusB.MouseLeave
         lbH.ForeColor = _fInactiveColor
         lbS.ForeColor = _fInactiveColor
         lbB.ForeColor = _fInactiveColor

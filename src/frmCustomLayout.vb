@@ -91,7 +91,7 @@ Public Class frmCustomLayout
         ' Drawing through CreateGraphics is not kept by the panel, so the Paint handler calls this
         ' again on every repaint.
         Dim g As Graphics = pnPalettePreview.CreateGraphics
-        Dim brushLarge As New SolidBrush(rectColor), brushNormal As New SolidBrush(rectColor_light)
+        Dim brushFirst As New SolidBrush(rectColor), brushNormal As New SolidBrush(rectColor_light)
         g.Clear(Color.White)
         Dim rectDraw As Rectangle
 
@@ -99,9 +99,9 @@ Public Class frmCustomLayout
             For c As Integer = 0 To numUDCols.Value - 1
                 ' The first cell is filled darker because its size is the one set by dragging.
                 If r = 0 And c = 0 Then
-                    ' Large rect
+                    ' First cell
                     rectDraw = New Rectangle(0, 0, numUDWidth.Value, numUDHeight.Value)
-                    g.FillRectangle(brushLarge, rectDraw)
+                    g.FillRectangle(brushFirst, rectDraw)
                 Else
                     ' Normal
                     rectDraw = New Rectangle(c * (numUDWidth.Value + numUDGap.Value) _
@@ -111,7 +111,7 @@ Public Class frmCustomLayout
                 End If
             Next
         Next
-        brushLarge.Dispose()
+        brushFirst.Dispose()
         brushNormal.Dispose()
         g.Dispose()
     End Sub
@@ -148,12 +148,12 @@ Public Class frmCustomLayout
     ''' <summary>
     ''' Remembers the grab point relative to whichever control received the press.
     ''' </summary>
-    Private Sub frmPalette_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown, pnMain.MouseDown, pnFrame_b.MouseDown, pnFrame_l.MouseDown, pnFrame_r.MouseDown, pnFrame_t.MouseDown
+    Private Sub frmCustomLayout_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown, pnMain.MouseDown, pnFrame_b.MouseDown, pnFrame_l.MouseDown, pnFrame_r.MouseDown, pnFrame_t.MouseDown
         _x = e.X
         _y = e.Y
     End Sub
 
-    Private Sub frmPalette_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove, pnMain.MouseMove, pnFrame_b.MouseMove, pnFrame_l.MouseMove, pnFrame_r.MouseMove, pnFrame_t.MouseMove
+    Private Sub frmCustomLayout_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove, pnMain.MouseMove, pnFrame_b.MouseMove, pnFrame_l.MouseMove, pnFrame_r.MouseMove, pnFrame_t.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             ' The form follows the cursor, so the offset from the grab point is the distance
             ' moved: grabbed at x 20, now at 25, the form moves 5 right.

@@ -1,7 +1,7 @@
 Partial Public Class frmPalette
     Inherits System.Windows.Forms.Form
 
-#Region "Windows Form Designer generated code "
+#Region "Controls created in code"
 
 ''' <summary>
 ''' Private, unlike the menu items, so only this class can reach the palette control. WithEvents

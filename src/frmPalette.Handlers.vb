@@ -1,8 +1,6 @@
 Partial Public Class frmPalette
     Inherits System.Windows.Forms.Form
 
-    'GenoColor Palette Control
-
     Public Enum Skin
         Black
         Standard
@@ -154,8 +152,7 @@ Partial Public Class frmPalette
         Try
             ' Dir returns an empty string when the file is absent, so the manual is opened only if
             ' it exists in the local data folder.
-            Dim A As String = Dir(Dir_LocalAppData & "\" & NAME_MANUAL_PC, FileAttribute.Normal)
-            If A <> "" Then
+            If Dir(Dir_LocalAppData & "\" & NAME_MANUAL_PC, FileAttribute.Normal) <> "" Then
                 Process.Start(Dir_LocalAppData & "\" & NAME_MANUAL_PC)
                 ' These status texts name the manual file directly and do not follow a change to
                 ' NAME_MANUAL_PC.

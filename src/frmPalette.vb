@@ -52,8 +52,6 @@ Partial Public Class frmPalette
 #Region "Constants, Properties and Declarations"
     Private Const MINWIDTH As Integer = 340
     Private Const MINSWATCHWIDTH As Integer = 130
-    'method for determining which corner/border is being grabbed to resize the form
-    'colors for frames: background(grey), border(black), font(grey)
     Private _gc As GenoColor.GenoColor
 
     ''' <summary>
@@ -67,12 +65,11 @@ Partial Public Class frmPalette
     Private _newHeight As Integer
 
     Private _NewColorSelected As Color
-    Private _x As Integer   'current ColorSpike
+    Private _x As Integer   'where the window was grabbed to move it
     Private _y As Integer
 
     ''' <summary>
-    ''' This stays Nothing until an instance is created and assigned, so it must be checked before
-    ''' use.
+    ''' Created by each constructor and used for every colour pick.
     ''' </summary>
     Private fColorPicker As frmColorPicker
 

@@ -5,7 +5,7 @@ Module modGUI
     ''' Setting the control's Region clips both drawing and mouse hits to the rounded outline. A
     ''' radius of 0 or less gives a plain rectangle.
     ''' </summary>
-    Public Sub ClipRoundCorners(ByVal ctrlToResize As Control, ByVal newX As Integer, ByVal newY As Integer, ByVal newWidth As Integer, ByVal newHeight As Integer, ByVal CornerRadius As Integer)
+    Public Sub ClipRoundCorners(ByVal ctrl As Control, ByVal newX As Integer, ByVal newY As Integer, ByVal newWidth As Integer, ByVal newHeight As Integer, ByVal CornerRadius As Integer)
         Dim DiameterX As Integer
         Dim path As New GraphicsPath(FillMode.Winding)
         ' Each corner arc sits in a square twice the radius, so a radius of 6 gives 12 by 12.
@@ -29,7 +29,7 @@ Module modGUI
         End If
         path.CloseFigure()
 
-        ctrlToResize.Region = New Region(path)
+        ctrl.Region = New Region(path)
     End Sub
 
     Public Sub PaintPaletteBorder(ByVal ctrl As Control, ByVal newX As Integer, ByVal newY As Integer, ByVal newWidth As Integer, ByVal newHeight As Integer)

@@ -118,7 +118,7 @@ Module modReadWriteINI
 
     Public Sub ReadINIData(ByRef frm As frmPalette, ByRef palette As GenoColor.PaletteControl_new, ByVal fileFullName As String)
         Dim FileNum As Integer = FreeFile()
-        Dim INIFullPath As String
+        Dim INIFileName As String
         Dim iRows As Integer
         Dim iCols As Integer
         Dim iGap As Integer
@@ -128,8 +128,8 @@ Module modReadWriteINI
 
         ' Dir returns only the file name without its folder, or an empty string when the file is
         ' missing, so this test passes only when the settings file exists.
-        INIFullPath = Dir(fileFullName, FileAttribute.Normal)
-        If INIFullPath = confFilename Then
+        INIFileName = Dir(fileFullName, FileAttribute.Normal)
+        If INIFileName = confFilename Then
             FileOpen(FileNum, fileFullName, OpenMode.Binary)
             Try
                 While Not EOF(FileNum)

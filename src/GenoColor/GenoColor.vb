@@ -21,7 +21,7 @@ Public Class GenoColor
             Throw New FormatException("Not a six-digit hex colour: " & hex)
         End If
         For Each ch As Char In s
-            If Uri.IsHexDigit(ch) = False Then
+            If Not Uri.IsHexDigit(ch) Then
                 Throw New FormatException("Not a six-digit hex colour: " & hex)
             End If
         Next

@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' Reads and writes a palette as text, one value a line: style, rows, cols, cell width, cell
 ''' height, gap, dC, dL, then one "#RRGGBB" line a cell. One per palette.
