@@ -1,7 +1,7 @@
 Imports System.Linq
 
 ''' <summary>
-''' The licence screen (jobs 1 to 4). No test here closes an unregistered licence form in this
+''' The licence screen: its start, Register, Purchase Now, and Info > License. No test here closes an unregistered licence form in this
 ''' process: its FormClosed ends the program, so that path runs in a program of its own.
 ''' </summary>
 Public Class LicenseTests

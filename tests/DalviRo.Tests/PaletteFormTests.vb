@@ -11,10 +11,6 @@ Friend Module PaletteFormDriver
         Return DirectCast(GetType(frmPalette).GetProperty("_palette", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), PaletteControl_new)
     End Function
 
-    Friend Function Field(ByVal f As frmPalette, ByVal name As String) As Object
-        Return GetType(frmPalette).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
-    End Function
-
     Friend Sub Raise(ByVal o As Object, ByVal method As String, ByVal e As EventArgs)
         o.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(o, {e})
     End Sub
@@ -104,7 +100,8 @@ Friend Module PaletteFormDriver
 End Module
 
 ''' <summary>
-''' Jobs 5 and 8 to 13 through the main window's own controls, and the rules they rest on.
+''' The main window through its own controls: suggestions and sliders at start, the eye-dropper,
+''' the status formats, swapping cells, swatches, undo and redo, and layouts; and the rules they rest on.
 ''' </summary>
 Public Class PaletteFormTests
     Implements IDisposable
@@ -122,9 +119,9 @@ Public Class PaletteFormTests
         CloseWindows()
     End Sub
 
-#Region "Jobs"
+#Region "Main window controls"
     <Fact>
-    Public Sub Job05_WindowShowsSuggestionsAroundStartColour_SlidersFromDiversity()
+    Public Sub WindowShowsSuggestionsAroundStartColour_SlidersFromDiversity()
         Assert.Equal(16, _p.Cells.Count)
         Assert.Equal(Rgb(_f.pbCurrentColor.BackColor), Rgb(_p.Cells(0)))
         Assert.True(Rgbs(_p).Distinct().Count() > 1)
@@ -138,7 +135,7 @@ Public Class PaletteFormTests
     End Sub
 
     <Fact>
-    Public Sub Job08_EyeDropperTakesThePixelOfTheNextClick()
+    Public Sub EyeDropperTakesThePixelOfTheNextClick()
         Dim c5 As Color = _p.Cells(5)
         _f.Refresh()
         Application.DoEvents()
@@ -161,7 +158,7 @@ Public Class PaletteFormTests
     End Sub
 
     <Fact>
-    Public Sub Job09_SelectedCellInStatus_ShowItemsSwitchFormat()
+    Public Sub SelectedCellInStatus_ShowItemsSwitchFormat()
         _p.SetPaletteStyle(PaletteControl_new.pStyle.eSixteenPatch, 0, 0, 0, 0, 0)
         _p.StartColor = Color.FromArgb(255, 128, 0)
         Mouse(_p, "OnMouseDown", CellPoint(_p, 0))
@@ -192,7 +189,7 @@ Public Class PaletteFormTests
     End Sub
 
     <Fact>
-    Public Sub Job10_DragOntoAnotherCellSwaps_StartColourFollows()
+    Public Sub DragOntoAnotherCellSwaps_StartColourFollows()
         Dim before() As Integer = Rgbs(_p)
         Drag(_p, 0, CellPoint(_p, 5))
 
@@ -204,7 +201,7 @@ Public Class PaletteFormTests
     End Sub
 
     <Fact>
-    Public Sub Job11_CellDraggedOutBecomesSwatch_FollowsFormat_ClosingLowersCount()
+    Public Sub CellDraggedOutBecomesSwatch_FollowsFormat_ClosingLowersCount()
         _f.menuShowHEX.PerformClick()
         Dim c2 As Color = _p.Cells(2)
         Drag(_p, 2, New Point(-60, -60))
@@ -243,7 +240,7 @@ Public Class PaletteFormTests
     End Sub
 
     <Fact>
-    Public Sub Job12_UndoRedoThroughButtonsAndMenu()
+    Public Sub UndoRedoThroughButtonsAndMenu()
         Dim first() As Integer = Rgbs(_p)
         _f.cmdGenerate.PerformClick()
         Dim second() As Integer = Rgbs(_p)
@@ -267,7 +264,7 @@ Public Class PaletteFormTests
     End Sub
 
     <Fact>
-    Public Sub Job13_LayoutItemsAndCustomEditor_WindowFitsThePalette()
+    Public Sub LayoutItemsAndCustomEditor_WindowFitsThePalette()
         _f.menu4patch.PerformClick()
         Assert.Equal(4, _p.Cells.Count)
         _f.menuSlim.PerformClick()

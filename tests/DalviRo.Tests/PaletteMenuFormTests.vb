@@ -4,7 +4,8 @@ Imports System.Reflection
 Imports GenoColor
 
 ''' <summary>
-''' Jobs 14 to 21 through the main window's menus, corners and files, and the rules they rest on.
+''' The main window through its menus, corners and files: modes, sorting, themes, on top and auto
+''' hide, files and the command line, settings, moving and resizing, and help; and the rules they rest on.
 ''' </summary>
 Public Class PaletteMenuFormTests
     Implements IDisposable
@@ -60,9 +61,9 @@ Public Class PaletteMenuFormTests
         Application.DoEvents()
     End Sub
 
-#Region "Jobs"
+#Region "Menus, corners and files"
     <Fact>
-    Public Sub Job14_SaturatedModeKeepsSaturationHigh_DuoModeBlends16Cells()
+    Public Sub SaturatedModeKeepsSaturationHigh_DuoModeBlends16Cells()
         ' Brightness kept at the start colour's, so byte rounding of dark colours cannot lower saturation
         _p.dL = 0
         _p.StartColor = Color.FromArgb(120, 140, 130)
@@ -86,7 +87,7 @@ Public Class PaletteMenuFormTests
     End Sub
 
     <Fact>
-    Public Sub Job15_SortByHueSaturationBrightness_StartColourStays()
+    Public Sub SortByHueSaturationBrightness_StartColourStays()
         _f.menuHuge.PerformClick()
         Dim start As Integer = Rgb(_p.Cells(0))
         For Each m As ToolStripMenuItem In {_f.menuSortByHue, _f.menuSortBySaturation, _f.menuSortByBrightness}
@@ -100,7 +101,7 @@ Public Class PaletteMenuFormTests
     End Sub
 
     <Fact>
-    Public Sub Job16_BlackThemeReachesNewSwatchesAndTheLayoutEditor()
+    Public Sub BlackThemeReachesNewSwatchesAndTheLayoutEditor()
         _f.menuTheme_Black.PerformClick()
         Assert.Equal(Color.FromArgb(51, 51, 51).ToArgb(), _f.BackColor.ToArgb())
         Drag(_p, 1, New Point(-50, -50))
@@ -120,7 +121,7 @@ Public Class PaletteMenuFormTests
     End Sub
 
     <Fact>
-    Public Sub Job17_AlwaysOnTopToggles_AutoHideFoldsTheInactiveWindow()
+    Public Sub AlwaysOnTopToggles_AutoHideFoldsTheInactiveWindow()
         _f.menuAlwaysOnTop.PerformClick()
         Assert.True(_f.menuAlwaysOnTop.Checked AndAlso _f.TopMost)
         _f.menuAlwaysOnTop.PerformClick()
@@ -139,7 +140,7 @@ Public Class PaletteMenuFormTests
     End Sub
 
     <Fact>
-    Public Sub Job18_SaveAsThenOpenGivesSameCells_NewGivesAWindow_BadFileSaysSo()
+    Public Sub SaveAsThenOpenGivesSameCells_NewGivesAWindow_BadFileSaysSo()
         Dim file As String = Path.Combine(TestDir, "slim.txt")
         _p.StartColor = Color.Red
         _f.menuSlim.PerformClick()
@@ -171,7 +172,7 @@ Public Class PaletteMenuFormTests
     End Sub
 
     <Fact>
-    Public Sub Job18_CommandLineStartColourOrFile()
+    Public Sub CommandLineStartColourOrFile()
         Dim g As frmPalette = WindowWithCommandLine("x", "255", "128", "0")
         Assert.Equal(Color.FromArgb(255, 128, 0).ToArgb(), Pal(g).StartColor.ToArgb())
         Assert.Equal(Color.FromArgb(255, 128, 0).ToArgb(), g.pbCurrentColor.BackColor.ToArgb())
@@ -193,7 +194,7 @@ Public Class PaletteMenuFormTests
     End Sub
 
     <Fact>
-    Public Sub Job19_SettingsWrittenOnCloseAndReadByTheNextWindow()
+    Public Sub SettingsWrittenOnCloseAndReadByTheNextWindow()
         _f.menu4patch.PerformClick()
         _f.menuShowHEX.PerformClick()
         _f.menuTheme_Black.PerformClick()
@@ -214,7 +215,7 @@ Public Class PaletteMenuFormTests
     End Sub
 
     <Fact>
-    Public Sub Job20_FrameDragMovesWindow_CornerDragTakesAsManyCellsAsFit()
+    Public Sub FrameDragMovesWindow_CornerDragTakesAsManyCellsAsFit()
         Dim loc As Point = _f.Location
         Mouse(_f.pnFrame_t, "OnMouseDown", New Point(100, 4))
         Mouse(_f.pnFrame_t, "OnMouseMove", New Point(110, 9))
@@ -246,7 +247,7 @@ Public Class PaletteMenuFormTests
     End Sub
 
     <Fact>
-    Public Sub Job21_AboutNamesTheProgram_GettingStartedSaysManualMissing()
+    Public Sub AboutNamesTheProgram_GettingStartedSaysManualMissing()
         Dim message As Func(Of String) = OnMessage("GenoPal Pro")
         _f.menuAbout.PerformClick()
         For Each part As String In {"GenoPal Pro 1.0.0.1", "Dorvevio Pte Ltd", "http://www.colortools.example", "support@colortools.example"}

@@ -3,8 +3,8 @@ Imports System.Reflection
 Imports GenoColor
 
 ''' <summary>
-''' Jobs 6 (sliders and Suggest More), 7 (start colour from the picker) and 14 (duo colours from the
-''' picker), and the picker's own rules: text entry, field, brightness, remembered colour.
+''' The sliders and Suggest More, the start colour and the duo colours chosen in the picker, and
+''' the picker's own rules: text entry, field, brightness, remembered colour.
 ''' </summary>
 Public Class PickerTests
 
@@ -53,9 +53,9 @@ Public Class PickerTests
     End Function
 #End Region
 
-#Region "Jobs"
+#Region "Through the main window"
     <Fact>
-    Public Sub Job06_SlidersSetDiversity_SuggestMoreSpreadsByThem()
+    Public Sub SlidersSetDiversity_SuggestMoreSpreadsByThem()
         Dim f As frmPalette = UiHelper.NewWindow()
         Try
             Dim p As PaletteControl_new = Pal(f)
@@ -91,7 +91,7 @@ Public Class PickerTests
     End Sub
 
     <Fact>
-    Public Sub Job07_PickerOkSetsStartColour_CloseKeepsIt()
+    Public Sub PickerOkSetsStartColour_CloseKeepsIt()
         Dim f As frmPalette = UiHelper.NewWindow()
         Try
             Dim p As PaletteControl_new = Pal(f)
@@ -120,7 +120,7 @@ Public Class PickerTests
     End Sub
 
     <Fact>
-    Public Sub Job14_DuoFirstAndLastCellsSetTheTwoColours()
+    Public Sub DuoFirstAndLastCellsSetTheTwoColours()
         Dim f As frmPalette = UiHelper.NewWindow()
         Try
             Dim p As PaletteControl_new = Pal(f)

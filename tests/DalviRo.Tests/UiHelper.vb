@@ -30,13 +30,6 @@ Friend Module UiHelper
         AllControls(f).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = text).PerformClick()
     End Sub
 
-    ''' <summary>
-    ''' All the text a form shows, so a test can read a message box's message.
-    ''' </summary>
-    Friend Function FormText(ByVal f As Form) As String
-        Return f.Text & vbLf & String.Join(vbLf, AllControls(f).Select(Function(c) c.Text))
-    End Function
-
     Private Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
     End Function
