@@ -246,7 +246,8 @@ Public Class PaletteControl_new
 #Region "Layout"
     ''' <summary>
     ''' Fixed styles ignore the sizes passed. Custom sizes below 1 (gap below 0) are raised to it.
-    ''' Cells that still exist keep their colours and new ones are suggested (in duo mode all are blended again). Not undoable.
+    ''' Cells that still exist keep their colours and new ones are suggested (in duo mode all are
+    ''' blended again). Not undoable.
     ''' </summary>
     Public Sub SetPaletteStyle(ByVal style As pStyle, ByVal rows As Integer, ByVal cols As Integer, ByVal width As Integer, ByVal height As Integer, ByVal gap As Integer)
         Select Case style
